@@ -45,6 +45,8 @@ Public Class Form1
         ' The form is shown before ReadADIF runs so the title progress is visible while the file
         ' is read.
         Show()
+        ' Row 0 is the all-time row that ShowTable fills.
+        DataGridView2.Rows.Add()
         With DataGridView3
             .Rows.Add()
             .Rows.Add()

@@ -1,0 +1,6 @@
+''' <summary>
+''' Form2 shows the yearly chart that Form1's Chart_1 fills.
+''' </summary>
+Public Class Form2
+
+End Class
