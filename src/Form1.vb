@@ -254,7 +254,7 @@ Public Class Form1
     Dim posQSL, posLoTW, posEQSL As Integer
     Dim totalDXCCFT8, totalDXCCFT4, totalDXCCPSK31 As Integer
 
-    Dim totalDXCCFT8QSL As String, totalDXCCFT4QSL, totalDXCCPSK31QSL As Integer
+    Dim totalDXCCFT8QSL, totalDXCCFT4QSL, totalDXCCPSK31QSL As Integer
     Dim totalDXCCFT8LOTW, totalDXCCFT4LOTW, totalDXCCPSK31LOTW As Integer
     Dim totalDXCCFT8QSL_LOTW, totalDXCCFT4QSL_LOTW, totalDXCCPSK31QSL_LOTW As Integer
     Dim totalDXCCFT8EQSL, totalDXCCFT4EQSL, totalDXCCPSK31EQSL As Integer
@@ -303,7 +303,7 @@ Public Class Form1
     Dim totalWASFT8, totalWASFT4, totalWASPSK31 As Integer
     Dim totalWASFT8QSL, totalWASFT4QSL, totalWASPSK31QSL As Integer
     Dim totalWASFT8LOTW, totalWASFT4LOTW, totalWASPSK31LOTW As Integer
-    Dim totalWASFT8QSL_LOTW, totalWASFT4QSL_LOTW As Integer, totalWASPSK31QSL_LOTW As String
+    Dim totalWASFT8QSL_LOTW, totalWASFT4QSL_LOTW, totalWASPSK31QSL_LOTW As Integer
     Dim totalWASFT8EQSL, totalWASFT4EQSL, totalWASPSK31EQSL As Integer
     Dim posWAS, LenWAS As Integer
     Dim strWAS As String
