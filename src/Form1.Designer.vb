@@ -129,7 +129,7 @@ Partial Class Form1
         'TextBox2
         '
         Me.TextBox2.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "Filetitle", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.TextBox2.Location = New System.Drawing.Point(248, 663)
+        Me.TextBox2.Location = New System.Drawing.Point(248, 723)
         Me.TextBox2.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.TextBox2.Name = "TextBox2"
         Me.TextBox2.Size = New System.Drawing.Size(203, 21)
@@ -139,7 +139,7 @@ Partial Class Form1
         'TextBox1
         '
         Me.TextBox1.DataBindings.Add(New System.Windows.Forms.Binding("Text", My.MySettings.Default, "Filename", True, System.Windows.Forms.DataSourceUpdateMode.OnPropertyChanged))
-        Me.TextBox1.Location = New System.Drawing.Point(32, 663)
+        Me.TextBox1.Location = New System.Drawing.Point(32, 723)
         Me.TextBox1.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
         Me.TextBox1.Name = "TextBox1"
         Me.TextBox1.Size = New System.Drawing.Size(198, 21)
@@ -443,11 +443,11 @@ Partial Class Form1
         Me.DataGridView3.RowHeadersVisible = False
         Me.DataGridView3.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.DataGridView3.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DataGridView3.RowTemplate.Height = 16
+        Me.DataGridView3.RowTemplate.Height = 19
         Me.DataGridView3.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView3.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.DataGridView3.ShowCellToolTips = False
-        Me.DataGridView3.Size = New System.Drawing.Size(540, 67)
+        Me.DataGridView3.Size = New System.Drawing.Size(540, 79)
         Me.DataGridView3.TabIndex = 9
         '
         'Column11
@@ -524,16 +524,16 @@ Partial Class Form1
         DataGridViewCellStyle20.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle20.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView4.DefaultCellStyle = DataGridViewCellStyle20
-        Me.DataGridView4.Location = New System.Drawing.Point(10, 432)
+        Me.DataGridView4.Location = New System.Drawing.Point(10, 456)
         Me.DataGridView4.Name = "DataGridView4"
         Me.DataGridView4.RowHeadersVisible = False
         Me.DataGridView4.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.DataGridView4.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DataGridView4.RowTemplate.Height = 16
+        Me.DataGridView4.RowTemplate.Height = 19
         Me.DataGridView4.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView4.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.DataGridView4.ShowCellToolTips = False
-        Me.DataGridView4.Size = New System.Drawing.Size(540, 67)
+        Me.DataGridView4.Size = New System.Drawing.Size(540, 79)
         Me.DataGridView4.TabIndex = 12
         '
         'Column17
@@ -607,16 +607,16 @@ Partial Class Form1
         DataGridViewCellStyle21.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle21.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView5.DefaultCellStyle = DataGridViewCellStyle21
-        Me.DataGridView5.Location = New System.Drawing.Point(10, 502)
+        Me.DataGridView5.Location = New System.Drawing.Point(10, 538)
         Me.DataGridView5.Name = "DataGridView5"
         Me.DataGridView5.RowHeadersVisible = False
         Me.DataGridView5.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.DataGridView5.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DataGridView5.RowTemplate.Height = 16
+        Me.DataGridView5.RowTemplate.Height = 19
         Me.DataGridView5.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView5.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.DataGridView5.ShowCellToolTips = False
-        Me.DataGridView5.Size = New System.Drawing.Size(540, 67)
+        Me.DataGridView5.Size = New System.Drawing.Size(540, 79)
         Me.DataGridView5.TabIndex = 15
         '
         'Column23
@@ -680,16 +680,16 @@ Partial Class Form1
         DataGridViewCellStyle22.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle22.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView6.DefaultCellStyle = DataGridViewCellStyle22
-        Me.DataGridView6.Location = New System.Drawing.Point(10, 572)
+        Me.DataGridView6.Location = New System.Drawing.Point(10, 620)
         Me.DataGridView6.Name = "DataGridView6"
         Me.DataGridView6.RowHeadersVisible = False
         Me.DataGridView6.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.DataGridView6.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DataGridView6.RowTemplate.Height = 16
+        Me.DataGridView6.RowTemplate.Height = 19
         Me.DataGridView6.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView6.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.DataGridView6.ShowCellToolTips = False
-        Me.DataGridView6.Size = New System.Drawing.Size(540, 67)
+        Me.DataGridView6.Size = New System.Drawing.Size(540, 79)
         Me.DataGridView6.TabIndex = 16
         '
         'Column29
@@ -753,16 +753,16 @@ Partial Class Form1
         DataGridViewCellStyle23.SelectionForeColor = System.Drawing.SystemColors.ControlText
         DataGridViewCellStyle23.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView7.DefaultCellStyle = DataGridViewCellStyle23
-        Me.DataGridView7.Location = New System.Drawing.Point(10, 362)
+        Me.DataGridView7.Location = New System.Drawing.Point(10, 374)
         Me.DataGridView7.Name = "DataGridView7"
         Me.DataGridView7.RowHeadersVisible = False
         Me.DataGridView7.RowTemplate.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         Me.DataGridView7.RowTemplate.DefaultCellStyle.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.DataGridView7.RowTemplate.Height = 16
+        Me.DataGridView7.RowTemplate.Height = 19
         Me.DataGridView7.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.DataGridView7.ScrollBars = System.Windows.Forms.ScrollBars.None
         Me.DataGridView7.ShowCellToolTips = False
-        Me.DataGridView7.Size = New System.Drawing.Size(540, 67)
+        Me.DataGridView7.Size = New System.Drawing.Size(540, 79)
         Me.DataGridView7.TabIndex = 17
         '
         'Column35
@@ -841,7 +841,7 @@ Partial Class Form1
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 15.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Window
-        Me.ClientSize = New System.Drawing.Size(562, 647)
+        Me.ClientSize = New System.Drawing.Size(562, 707)
         Me.Controls.Add(Me.TextBox3)
         Me.Controls.Add(Me.CheckBox1)
         Me.Controls.Add(Me.DataGridView7)
