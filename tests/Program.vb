@@ -53,14 +53,14 @@ End Module
 ''' <summary>
 ''' Answers every modal window that opens while it lives, from a WinForms Timer on the test's own
 ''' thread, so that no run waits for a person: message boxes with OK, the open dialog with Open
-''' (or Cancel). It keeps the text of each message box it answers.
+''' (or Cancel). It keeps the text of each message box, and the title of each dialog, it answers.
 ''' </summary>
 Friend Class Modal
     Implements IDisposable
 
     Private WithEvents Timer As New Timer With {.Interval = 50}
     Private ReadOnly cancelDialog As Boolean
-    Friend ReadOnly Messages As New List(Of String)
+    Friend ReadOnly Answered As New List(Of String)
 
     Friend Sub New(Optional cancel As Boolean = False)
         cancelDialog = cancel
@@ -71,8 +71,8 @@ Friend Class Modal
         For Each window As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
             ' Mono's message box keeps its text in this field; it has no control that shows it.
             Dim text As FieldInfo = window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Answered.Add(If(text Is Nothing, window.Text, CStr(text.GetValue(window))))
             If text IsNot Nothing Then
-                Messages.Add(CStr(text.GetValue(window)))
                 window.DialogResult = DialogResult.OK
             ElseIf cancelDialog Then
                 window.CancelButton.PerformClick()
