@@ -617,7 +617,9 @@ Public Class Form1
             End If
         End If
 
-        ' The state is read only for these three DXCC codes.
+        ' The state is read only for these three DXCC codes. A record from elsewhere has none, so
+        ' it does not count the previous record's state.
+        posWAS = 0
         If strDXCC = "006" Or strDXCC = "110" Or strDXCC = "291" Then
             ' The tag must carry length 2 exactly. The value starts at pos+9 and is upper-cased so
             ' "ab" and "AB" count once.
