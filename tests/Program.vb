@@ -9,12 +9,13 @@ Imports System.Reflection
 Friend Module Program
 
     ''' <summary>
-    ''' Points the settings at the log, as a saved start does, then creates and shows Form1.
+    ''' Points the settings at the log, with "Show All time chart" ticked, as a saved start does,
+    ''' then creates and shows Form1.
     ''' </summary>
-    Friend Function Start(log As String, Optional allTime As Boolean = True) As Form1
+    Friend Function Start(log As String) As Form1
         Global.SummaryQSObyMode.My.MySettings.Default.Filename = log
         Global.SummaryQSObyMode.My.MySettings.Default.Filetitle = Path.GetFileName(log)
-        Global.SummaryQSObyMode.My.MySettings.Default.AllTime = allTime
+        Global.SummaryQSObyMode.My.MySettings.Default.AllTime = True
         Dim form As New Form1()
         form.Show()
         Return form

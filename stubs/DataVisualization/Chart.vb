@@ -19,8 +19,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Public Property DataSource As Object
 
         Public Sub New()
-            BackColor = Color.White
-            SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
+            SetStyle(ControlStyles.ResizeRedraw, True)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -51,6 +50,7 @@ Namespace System.Windows.Forms.DataVisualization.Charting
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             Dim g As Graphics = e.Graphics
+            g.Clear(Color.White)
             Dim lineHeight As Single = Font.GetHeight(g)
             Dim top As Single = 2
             For Each t As Title In Titles
