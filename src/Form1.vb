@@ -361,6 +361,7 @@ Public Class Form1
                     lenMode = Val(Mid(strLine, posMode + 6, 1))
                     strMode = Mid(strLine, posMode + 8, lenMode)
 
+                    strSubMode = ""
                     posSubMode = InStr(strLine, "<SUBMODE:")
                     If posSubMode <> 0 Then
                         lenSubMode = Val(Mid(strLine, posSubMode + 9, 1))
@@ -605,6 +606,8 @@ Public Class Form1
         ElseIf lenDXCC = 2 Then
             strDXCC = "0" & strDXCC
         End If
+        ' A record without CQZ gets zone "00", which the Check routines do not count.
+        strWAZ = "00"
         posWAZ = InStr(strLine, "<CQZ:")
         If posWAZ <> 0 Then
             ' A one-digit zone is padded to two, so "<CQZ:1>5" gives "05" and zones compare at a
@@ -643,8 +646,10 @@ Public Class Form1
             strGRID = Mid(strGRID, 1, 4)
         End If
 
+        ' The continent tag must have length 2, and a value of "??" is ignored. Without one,
+        ' strWAC stays empty and the Check routines do not count it.
+        strWAC = ""
         posWAC = InStr(strLine, "<CONT:2>")
-        ' The continent tag must have length 2, and a value of "??" is ignored.
         If posWAC <> 0 And Mid(strLine, posWAC + 8, 2) <> "??" Then
             strWAC = Mid(strLine, posWAC + 8, 2)
         End If
@@ -657,12 +662,13 @@ Public Class Form1
 
         ' Each temp... string is a seen-list of values joined by CR/LF. A value is counted only
         ' the first time InStr fails to find it, so each total... is a count of distinct values.
-        If InStr(tempDXCCFT8, strDXCC) = 0 Then
+        ' A record without a DXCC tag counts no entity.
+        If posDXCC <> 0 And InStr(tempDXCCFT8, strDXCC) = 0 Then
             tempDXCCFT8 = tempDXCCFT8 & strDXCC & vbCrLf
             totalDXCCFT8 += 1
         End If
 
-        ' Zone "00" comes from a CQZ of 0 and is not counted.
+        ' Zone "00" comes from a CQZ of 0, or from no CQZ, and is not counted.
         If strWAZ <> "00" And InStr(tempWAZFT8, strWAZ) = 0 Then
             tempWAZFT8 = tempWAZFT8 & strWAZ & vbCrLf
             totalWAZFT8 += 1
@@ -678,7 +684,7 @@ Public Class Form1
             totalGRIDFT8 += 1
         End If
 
-        If InStr(tempWACFT8, strWAC) = 0 Then
+        If strWAC <> "" And InStr(tempWACFT8, strWAC) = 0 Then
             tempWACFT8 = tempWACFT8 & strWAC & vbCrLf
             totalWACFT8 += 1
         End If
@@ -688,7 +694,7 @@ Public Class Form1
 
             totalQSOFT8QSL += 1
 
-            If InStr(tempDXCCFT8QSL, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT8QSL, strDXCC) = 0 Then
                 tempDXCCFT8QSL = tempDXCCFT8QSL & strDXCC & vbCrLf
                 totalDXCCFT8QSL += 1
             End If
@@ -713,7 +719,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACFT8QSL, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT8QSL, strWAC) = 0 Then
                 tempWACFT8QSL = tempWACFT8QSL & strWAC & vbCrLf
                 totalWACFT8QSL += 1
             End If
@@ -726,7 +732,7 @@ Public Class Form1
 
             totalQSOFT8LOTW += 1
 
-            If InStr(tempDXCCFT8LOTW, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT8LOTW, strDXCC) = 0 Then
                 tempDXCCFT8LOTW = tempDXCCFT8LOTW & strDXCC & vbCrLf
                 totalDXCCFT8LOTW += 1
             End If
@@ -752,7 +758,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACFT8LOTW, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT8LOTW, strWAC) = 0 Then
                 tempWACFT8LOTW = tempWACFT8LOTW & strWAC & vbCrLf
                 totalWACFT8LOTW += 1
             End If
@@ -767,7 +773,7 @@ Public Class Form1
             ' columns before it, shown under "QSL & LoTW".
             totalQSOFT8QSL_LOTW += 1
 
-            If InStr(tempDXCCFT8QSL_LOTW, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT8QSL_LOTW, strDXCC) = 0 Then
                 tempDXCCFT8QSL_LOTW = tempDXCCFT8QSL_LOTW & strDXCC & vbCrLf
                 totalDXCCFT8QSL_LOTW += 1
             End If
@@ -789,7 +795,7 @@ Public Class Form1
                 totalGRIDFT8QSL_LOTW += 1
             End If
 
-            If InStr(tempWACFT8QSL_LOTW, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT8QSL_LOTW, strWAC) = 0 Then
                 tempWACFT8QSL_LOTW = tempWACFT8QSL_LOTW & strWAC & vbCrLf
                 totalWACFT8QSL_LOTW += 1
             End If
@@ -800,7 +806,7 @@ Public Class Form1
         If posEQSL <> 0 Then
             totalQSOFT8EQSL += 1
 
-            If InStr(tempDXCCFT8EQSL, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT8EQSL, strDXCC) = 0 Then
                 tempDXCCFT8EQSL = tempDXCCFT8EQSL & strDXCC & vbCrLf
                 totalDXCCFT8EQSL += 1
             End If
@@ -823,7 +829,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACFT8EQSL, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT8EQSL, strWAC) = 0 Then
                 tempWACFT8EQSL = tempWACFT8EQSL & strWAC & vbCrLf
                 totalWACFT8EQSL += 1
             End If
@@ -836,7 +842,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Check2()
 
-        If InStr(tempDXCCFT4, strDXCC) = 0 Then
+        If posDXCC <> 0 And InStr(tempDXCCFT4, strDXCC) = 0 Then
             tempDXCCFT4 = tempDXCCFT4 & strDXCC & vbCrLf
             totalDXCCFT4 += 1
         End If
@@ -856,7 +862,7 @@ Public Class Form1
             totalGRIDFT4 += 1
         End If
 
-        If InStr(tempWACFT4, strWAC) = 0 Then
+        If strWAC <> "" And InStr(tempWACFT4, strWAC) = 0 Then
             tempWACFT4 = tempWACFT4 & strWAC & vbCrLf
             totalWACFT4 += 1
         End If
@@ -867,7 +873,7 @@ Public Class Form1
 
             totalQSOFT4QSL += 1
 
-            If InStr(tempDXCCFT4QSL, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT4QSL, strDXCC) = 0 Then
                 tempDXCCFT4QSL = tempDXCCFT4QSL & strDXCC & vbCrLf
                 totalDXCCFT4QSL += 1
             End If
@@ -892,7 +898,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACFT4QSL, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT4QSL, strWAC) = 0 Then
                 tempWACFT4QSL = tempWACFT4QSL & strWAC & vbCrLf
                 totalWACFT4QSL += 1
             End If
@@ -906,7 +912,7 @@ Public Class Form1
             totalQSOFT4LOTW += 1
 
 
-            If InStr(tempDXCCFT4LOTW, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT4LOTW, strDXCC) = 0 Then
                 tempDXCCFT4LOTW = tempDXCCFT4LOTW & strDXCC & vbCrLf
                 totalDXCCFT4LOTW += 1
             End If
@@ -930,7 +936,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACFT4LOTW, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT4LOTW, strWAC) = 0 Then
                 tempWACFT4LOTW = tempWACFT4LOTW & strWAC & vbCrLf
                 totalWACFT4LOTW += 1
             End If
@@ -943,7 +949,7 @@ Public Class Form1
 
             totalQSOFT4QSL_LOTW += 1
 
-            If InStr(tempDXCCFT4QSL_LOTW, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT4QSL_LOTW, strDXCC) = 0 Then
                 tempDXCCFT4QSL_LOTW = tempDXCCFT4QSL_LOTW & strDXCC & vbCrLf
                 totalDXCCFT4QSL_LOTW += 1
             End If
@@ -966,7 +972,7 @@ Public Class Form1
                 totalGRIDFT4QSL_LOTW += 1
             End If
 
-            If InStr(tempWACFT4QSL_LOTW, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT4QSL_LOTW, strWAC) = 0 Then
                 tempWACFT4QSL_LOTW = tempWACFT4QSL_LOTW & strWAC & vbCrLf
                 totalWACFT4QSL_LOTW += 1
             End If
@@ -978,7 +984,7 @@ Public Class Form1
 
             totalQSOFT4EQSL += 1
 
-            If InStr(tempDXCCFT4EQSL, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCFT4EQSL, strDXCC) = 0 Then
                 tempDXCCFT4EQSL = tempDXCCFT4EQSL & strDXCC & vbCrLf
                 totalDXCCFT4EQSL += 1
             End If
@@ -1002,7 +1008,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACFT4EQSL, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACFT4EQSL, strWAC) = 0 Then
                 tempWACFT4EQSL = tempWACFT4EQSL & strWAC & vbCrLf
                 totalWACFT4EQSL += 1
             End If
@@ -1015,7 +1021,7 @@ Public Class Form1
     ''' </summary>
     Private Sub Check3()
 
-        If InStr(tempDXCCPSK31, strDXCC) = 0 Then
+        If posDXCC <> 0 And InStr(tempDXCCPSK31, strDXCC) = 0 Then
             tempDXCCPSK31 = tempDXCCPSK31 & strDXCC & vbCrLf
             totalDXCCPSK31 += 1
 
@@ -1038,7 +1044,7 @@ Public Class Form1
         End If
 
 
-        If InStr(tempWACPSK31, strWAC) = 0 Then
+        If strWAC <> "" And InStr(tempWACPSK31, strWAC) = 0 Then
             tempWACPSK31 = tempWACPSK31 & strWAC & vbCrLf
             totalWACPSK31 += 1
         End If
@@ -1048,7 +1054,7 @@ Public Class Form1
 
             totalQSOPSK31QSL += 1
 
-            If InStr(tempDXCCPSK31QSL, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCPSK31QSL, strDXCC) = 0 Then
                 tempDXCCPSK31QSL = tempDXCCPSK31QSL & strDXCC & vbCrLf
                 totalDXCCPSK31QSL += 1
             End If
@@ -1073,7 +1079,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACPSK31QSL, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACPSK31QSL, strWAC) = 0 Then
                 tempWACPSK31QSL = tempWACPSK31QSL & strWAC & vbCrLf
                 totalWACPSK31QSL += 1
             End If
@@ -1088,7 +1094,7 @@ Public Class Form1
 
             totalQSOPSK31LOTW += 1
 
-            If InStr(tempDXCCPSK31LOTW, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCPSK31LOTW, strDXCC) = 0 Then
                 tempDXCCPSK31LOTW = tempDXCCPSK31LOTW & strDXCC & vbCrLf
                 totalDXCCPSK31LOTW += 1
             End If
@@ -1113,7 +1119,7 @@ Public Class Form1
             End If
 
 
-            If InStr(tempWACPSK31LOTW, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACPSK31LOTW, strWAC) = 0 Then
                 tempWACPSK31LOTW = tempWACPSK31LOTW & strWAC & vbCrLf
                 totalWACPSK31LOTW += 1
             End If
@@ -1126,7 +1132,7 @@ Public Class Form1
 
             totalQSOPSK31QSL_LOTW += 1
 
-            If InStr(tempDXCCPSK31QSL_LOTW, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCPSK31QSL_LOTW, strDXCC) = 0 Then
                 tempDXCCPSK31QSL_LOTW = tempDXCCPSK31QSL_LOTW & strDXCC & vbCrLf
                 totalDXCCPSK31QSL_LOTW += 1
             End If
@@ -1148,7 +1154,7 @@ Public Class Form1
                 totalGRIDPSK31QSL_LOTW += 1
             End If
 
-            If InStr(tempWACPSK31QSL_LOTW, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACPSK31QSL_LOTW, strWAC) = 0 Then
                 tempWACPSK31QSL_LOTW = tempWACPSK31QSL_LOTW & strWAC & vbCrLf
                 totalWACPSK31QSL_LOTW += 1
             End If
@@ -1160,7 +1166,7 @@ Public Class Form1
 
             totalQSOPSK31EQSL += 1
 
-            If InStr(tempDXCCPSK31EQSL, strDXCC) = 0 Then
+            If posDXCC <> 0 And InStr(tempDXCCPSK31EQSL, strDXCC) = 0 Then
                 tempDXCCPSK31EQSL = tempDXCCPSK31EQSL & strDXCC & vbCrLf
                 totalDXCCPSK31EQSL += 1
             End If
@@ -1182,7 +1188,7 @@ Public Class Form1
                 totalGRIDPSK31EQSL += 1
             End If
 
-            If InStr(tempWACPSK31EQSL, strWAC) = 0 Then
+            If strWAC <> "" And InStr(tempWACPSK31EQSL, strWAC) = 0 Then
                 tempWACPSK31EQSL = tempWACPSK31EQSL & strWAC & vbCrLf
                 totalWACPSK31EQSL += 1
             End If

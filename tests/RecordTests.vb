@@ -54,11 +54,14 @@ Public Class RecordTests
             "<CALL:5>K1ABC <QSO_DATE:8:D>20200101 <MODE:3>FT8 <DXCC:3>291 <CQZ:2>15 <STATE:2>MA <GRIDSQUARE:6>FN42ab <CONT:2>NA",
             "<CALL:5>K1ABD <QSO_DATE:8:D>20200102 <MODE:3>FT8 <DXCC:3>291 <CQZ:1>5 <STATE:2>ma <GRIDSQUARE:6>FN42cd <CONT:2>??",
             "<CALL:5>K1ABE <QSO_DATE:8:D>20200103 <MODE:3>FT8 <DXCC:1>1 <CQZ:1>5 <GRIDSQUARE:4>FN42 <CONT:2>NA",
-            "<CALL:5>K1ABF <QSO_DATE:8:D>20200104 <MODE:4>MFSK <SUBMODE:3>FT4 <DXCC:3>230 <CQZ:2>14 <CONT:2>EU")
+            "<CALL:5>K1ABF <QSO_DATE:8:D>20200104 <MODE:4>MFSK <SUBMODE:3>FT4 <DXCC:3>230 <CQZ:2>14 <CONT:2>EU",
+            "<CALL:5>K1ABG <QSO_DATE:8:D>20200105 <MODE:3>FT8 <QSL_RCVD:1>Y")
         Using form As Form1 = Start(log)
+            Dim grids As DataGridView() = {form.DataGridView3, form.DataGridView4, form.DataGridView5, form.DataGridView6, form.DataGridView7}
             ' FT8 worked: DXCC 291 and 001; zones 15 and 05; one state; one grid square; one continent.
-            Assert.Equal("2 2 1 1 1", String.Join(" ", {form.DataGridView3, form.DataGridView4, form.DataGridView5, form.DataGridView6, form.DataGridView7}.
-                                                       Select(Function(g) RowOf(g, 2)(1))))
+            Assert.Equal("2 2 1 1 1", String.Join(" ", grids.Select(Function(g) RowOf(g, 2)(1))))
+            ' The confirmed FT8 record has no DXCC, zone, state, square or continent of its own.
+            Assert.Equal("0 0 0 0 0", String.Join(" ", grids.Select(Function(g) RowOf(g, 2)(2))))
             ' The FT4 record is German: no state, though the record before it had one.
             Assert.Equal("0", RowOf(form.DataGridView5, 1)(1))
         End Using
