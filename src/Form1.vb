@@ -270,7 +270,7 @@ Public Class Form1
     Dim tempDXCCFT8QSL_LOTW, tempDXCCFT4QSL_LOTW, tempDXCCPSK31QSL_LOTW As String
     Dim tempDXCCFT8EQSL, tempDXCCFT4EQSL, tempDXCCPSK31EQSL As String
 
-    Dim n As Integer
+    Dim n As Integer = 1
 
     Dim totalWAZFT8, totalWAZFT4, totalWAZPSK31 As Integer
     Dim totalWAZFT8QSL, totalWAZFT4QSL, totalWAZPSK31QSL As Integer
@@ -1615,8 +1615,9 @@ Public Class Form1
         spanYear = DataGridView1.Rows.Count - 1
 
         ' Chart_1 adds series by column name, and names must be unique in the collection, so the
-        ' old series are removed first.
+        ' old series are removed first. It adds the title too, so the old one goes as well.
         Form2.Chart1.Series.Clear()
+        Form2.Chart1.Titles.Clear()
 
         Chart_1()
         Form2.Show()
@@ -1659,6 +1660,8 @@ Public Class Form1
 
     Private Sub DataGridView1_Click(sender As Object, e As EventArgs) Handles DataGridView1.Click
         ' The clicked row in the sorted grid becomes the row the chart reads.
+        ' The trailing new-entry row holds no year, so it leaves the chart as it is.
+        If DataGridView1.CurrentRow.IsNewRow Then Exit Sub
         posYear = DataGridView1.CurrentCell.RowIndex
         Chart()
     End Sub

@@ -26,6 +26,12 @@ Public Class ChartTests
             ClickOn(form.DataGridView1)
             Assert.Equal("CW: 2020=2" & vbLf & "FT4: 2020=0" & vbLf & "FT8: 2020=1" & vbLf & "PSK: 2020=0" & vbLf &
                          "RTTY: 2020=1" & vbLf & "SSB: 2020=0" & vbLf & "Others: 2020=0", Points(form.Chart1))
+
+            ' The empty new-entry row has no year to show, so the chart stays as it was.
+            Dim shown As String = Points(form.Chart1)
+            form.DataGridView1.CurrentCell = form.DataGridView1.Rows(form.DataGridView1.NewRowIndex).Cells(0)
+            ClickOn(form.DataGridView1)
+            Assert.Equal(shown, Points(form.Chart1))
         End Using
     End Sub
 
