@@ -381,11 +381,11 @@ Public Class Form1
                                 numYearFT8 += 1
                                 totalQSOFT8 += 1
 
-                                ' ADIF_Check must run before Check, Check2 or Check3, because it
-                                ' loads strDXCC, strWAZ, strWAS, strGRID, strWAC and the
-                                ' confirmation positions from the current strLine.
+                                ' ADIF_Check must run before CheckFT8, CheckFT4 or CheckPSK31,
+                                ' because it loads strDXCC, strWAZ, strWAS, strGRID, strWAC and
+                                ' the confirmation positions from the current strLine.
                                 ADIF_Check()
-                                Check()
+                                CheckFT8()
                             Case "CW"
                                 numYearCW += 1
 
@@ -403,7 +403,7 @@ Public Class Form1
                                     totalQSOPSK31 += 1
 
                                     ADIF_Check()
-                                    Check3()
+                                    CheckPSK31()
 
                                 End If
 
@@ -419,7 +419,7 @@ Public Class Form1
                                     numYearFT4 += 1
                                     totalQSOFT4 += 1
                                     ADIF_Check()
-                                    Check2()
+                                    CheckFT4()
                                 End If
 
                             Case Else
@@ -441,7 +441,7 @@ Public Class Form1
                                     totalQSOFT8 += 1
                                     ADIF_Check()
 
-                                    Check()
+                                    CheckFT8()
 
                                 Case "CW"
                                     numYearCW += 1
@@ -455,7 +455,7 @@ Public Class Form1
                                         totalQSOPSK31 += 1
                                         ADIF_Check()
 
-                                        Check3()
+                                        CheckPSK31()
 
                                     End If
 
@@ -468,7 +468,7 @@ Public Class Form1
                                         numYearFT4 += 1
                                         totalQSOFT4 += 1
                                         ADIF_Check()
-                                        Check2()
+                                        CheckFT4()
                                     End If
 
                                 Case Else
@@ -497,7 +497,7 @@ Public Class Form1
                                     totalQSOFT8 += 1
 
                                     ADIF_Check()
-                                    Check()
+                                    CheckFT8()
 
                                 Case "CW"
                                     numYearCW += 1
@@ -510,7 +510,7 @@ Public Class Form1
                                     If strSubMode = "PSK31" Then
                                         totalQSOPSK31 += 1
                                         ADIF_Check()
-                                        Check3()
+                                        CheckPSK31()
                                     End If
 
                                 Case "RTTY"
@@ -522,7 +522,7 @@ Public Class Form1
                                         numYearFT4 += 1
                                         totalQSOFT4 += 1
                                         ADIF_Check()
-                                        Check2()
+                                        CheckFT4()
                                     End If
 
                                 Case Else
@@ -655,10 +655,10 @@ Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Check adds the current FT8 record to the worked lists, then to the QSL, LoTW, QSL-or-LoTW
+    ''' CheckFT8 adds the current FT8 record to the worked lists, then to the QSL, LoTW, QSL-or-LoTW
     ''' and eQSL lists as its flags allow.
     ''' </summary>
-    Private Sub Check()
+    Private Sub CheckFT8()
 
         ' Each temp... string is a seen-list of values joined by CR/LF. A value is counted only
         ' the first time InStr fails to find it, so each total... is a count of distinct values.
@@ -838,9 +838,9 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' Check2 makes the same tallies as Check, kept in separate FT4 lists and totals.
+    ''' CheckFT4 makes the same tallies as CheckFT8, kept in separate FT4 lists and totals.
     ''' </summary>
-    Private Sub Check2()
+    Private Sub CheckFT4()
 
         If posDXCC <> 0 And InStr(tempDXCCFT4, strDXCC) = 0 Then
             tempDXCCFT4 = tempDXCCFT4 & strDXCC & vbCrLf
@@ -1017,9 +1017,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Check3 makes the same tallies as Check, kept in separate PSK31 lists and totals.
+    ''' CheckPSK31 makes the same tallies as CheckFT8, kept in separate PSK31 lists and totals.
     ''' </summary>
-    Private Sub Check3()
+    Private Sub CheckPSK31()
 
         If posDXCC <> 0 And InStr(tempDXCCPSK31, strDXCC) = 0 Then
             tempDXCCPSK31 = tempDXCCPSK31 & strDXCC & vbCrLf
