@@ -1501,9 +1501,9 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Chart_1()
+    Private Sub ChartYearly()
         Dim ds As DataSet
-        ds = GetData_1()
+        ds = GetDataYearly()
         With Form2
             .Chart1.DataSource = ds
             .Chart1.Titles.Add("QSOs by Mode/Year")
@@ -1556,7 +1556,7 @@ Public Class Form1
 
             With .Chart1
 
-                ' Seven series, one per count column of GetData_1. A change in that column count
+                ' Seven series, one per count column of GetDataYearly. A change in that column count
                 ' must change this list.
                 .Series(0)("DrawingStyle") = "Cylinder"
                 .Series(1)("DrawingStyle") = "Cylinder"
@@ -1573,9 +1573,9 @@ Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' GetData_1 builds one row per year for the yearly chart.
+    ''' GetDataYearly builds one row per year for the yearly chart.
     ''' </summary>
-    Private Function GetData_1() As DataSet
+    Private Function GetDataYearly() As DataSet
 
         Dim ds1 As New DataSet
         Dim dt1 As New DataTable
@@ -1614,12 +1614,12 @@ Public Class Form1
         ' Rows.Count - 1 leaves out the grid's trailing new-entry row.
         spanYear = DataGridView1.Rows.Count - 1
 
-        ' Chart_1 adds series by column name, and names must be unique in the collection, so the
+        ' ChartYearly adds series by column name, and names must be unique in the collection, so the
         ' old series are removed first. It adds the title too, so the old one goes as well.
         Form2.Chart1.Series.Clear()
         Form2.Chart1.Titles.Clear()
 
-        Chart_1()
+        ChartYearly()
         Form2.Show()
 
     End Sub

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Form2 shows the yearly chart that Form1's Chart_1 fills.
+''' Form2 shows the yearly chart that Form1's ChartYearly fills.
 ''' </summary>
 Public Class Form2
 
