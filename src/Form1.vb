@@ -19,7 +19,6 @@ Public Class Form1
     ''' Counters for the year in progress, reset whenever the year changes.
     ''' </summary>
     Dim numYearCW, numYearFT4, numYearFT8, numYearPSK, numYearRTTY, numYearSSB, numYearOthers, numYear As Long
-    Dim totalAll As Long
     Dim strTemp, strTemp2, strLine, tempYear As String
     Dim posCall, lenCall As Integer
     Dim strCall As String
@@ -242,13 +241,6 @@ Public Class Form1
     Dim totalQSOFT8EQSL, totalQSOFT4EQSL, totalQSOPSK31EQSL As Integer
     Dim totalQSOFT8QSL_LOTW, totalQSOFT4QSL_LOTW, totalQSOPSK31QSL_LOTW As Integer
 
-
-    Dim tempQSOFT8, tempQSOFT4, tempQSOPSK31 As String
-    Dim tempQSOFT8QSL, tempQSOFT4QSL, temQSOPSK31QSL As String
-    Dim tempQSOFT8LOTW, tempQSOFT4LOTW, tempQSOPSK31LOTW As String
-    Dim tempQSOFT8QSL_LOTW, tempQSOFT4QSL_LOTW, tempQSOPSK31QSL_LOTW As String
-    Dim tempQSOFT8EQSL, tempQSOFT4EQSL, tempQSOPSK31EQSL As String
-
     Dim posDXCC, lenDXCC As Integer
     Dim strDXCC As String
     Dim posQSL, posLoTW, posEQSL As Integer
@@ -291,7 +283,7 @@ Public Class Form1
     Dim totalWACFT8LOTW, totalWACFT4LOTW, totalWACPSK31LOTW As Integer
     Dim totalWACFT8QSL_LOTW, totalWACFT4QSL_LOTW, totalWACPSK31QSL_LOTW As Integer
     Dim totalWACFT8EQSL, totalWACFT4EQSL, totalWACPSK31EQSL As Integer
-    Dim posWAC, LenWAC As Integer
+    Dim posWAC As Integer
     Dim strWAC As String
 
     Dim tempWACFT8, tempWACFT4, tempWACPSK31 As String
@@ -1420,7 +1412,7 @@ Public Class Form1
             Chart1.Series.Add(SeriesName)
 
             Chart1.Series(SeriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedBar
-            Chart1.Series(SeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+            Chart1.Series(SeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
 
             Chart1.Series(SeriesName).YValueMembers = SeriesName
@@ -1518,7 +1510,7 @@ Public Class Form1
                 .Chart1.Series(SeriesName).ChartType = DataVisualization.Charting.SeriesChartType.StackedColumn
                 .Chart1.Series(SeriesName).Label = ""
                 .Chart1.Series(SeriesName).Font = New System.Drawing.Font("Arial", 8, FontStyle.Bold)
-                .Chart1.Series(SeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName.ToString
+                .Chart1.Series(SeriesName).XValueMember = ds.Tables(0).Columns(0).ColumnName
 
                 With .Chart1.ChartAreas(0)
                     .AxisX.MajorGrid.Enabled = False
