@@ -1,5 +1,6 @@
-' Stand-in for the .NET Framework chart control (System.Windows.Forms.DataVisualization), which
-' Mono lacks. It binds a DataSet the way SummaryQSObyMode asks and draws a plain stacked bar chart.
+' Stand-in for the .NET Framework chart control (System.Windows.Forms.DataVisualization), whose
+' Mono build throws NotImplementedException from DataBind. It binds a DataSet the way
+' SummaryQSObyMode asks and draws a plain stacked bar chart.
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Class Chart

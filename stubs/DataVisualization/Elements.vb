@@ -1,6 +1,6 @@
-' Stand-in for the .NET Framework chart control (System.Windows.Forms.DataVisualization), which
-' Mono lacks: the chart's parts that SummaryQSObyMode sets. Only Series, DataPoint and Title are
-' read back, by Chart; the rest only hold what they are given.
+' Stand-in for the .NET Framework chart control (System.Windows.Forms.DataVisualization), whose
+' Mono build does not work: the chart's parts that SummaryQSObyMode sets. Only Series,
+' DataPoint and Title are read back, by Chart; the rest only hold what they are given.
 Namespace System.Windows.Forms.DataVisualization.Charting
 
     Public Enum SeriesChartType
